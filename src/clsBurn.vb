@@ -11,7 +11,8 @@ Public MustInherit Class clsBurn
 
     Public Sub New(ByVal isoFile As String, ByVal drive As String)
         Me.isoFile = isoFile
-        Me.drive = drive
+        ' The tools take the drive without its trailing backslash ("D:\" becomes "D:").
+        Me.drive = drive.TrimEnd("\"c)
     End Sub
 
     ''' <summary>

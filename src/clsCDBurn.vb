@@ -11,8 +11,8 @@ Public Class clsCDBurn
     End Sub
 
     Public Function Burn() As String
-        ' cdburn <drive> [-erase] "<image>" [-sao]; the drive goes without its trailing backslash.
-        Dim args As String = drive.TrimEnd("\"c)
+        ' cdburn <drive> [-erase] "<image>" [-sao]
+        Dim args As String = drive
         If EraseBeforeBurn Then args += " -erase"
         args += " """ + isoFile + """"
         If UseSAO Then args += " -sao"

@@ -9,8 +9,8 @@ Public Class clsDVDBurn
     End Sub
 
     Public Function Burn() As String
-        ' dvdburn <drive> "<image>" [/erase]; the drive goes without its trailing backslash.
-        Dim args As String = drive.TrimEnd("\"c) + " """ + isoFile + """"
+        ' dvdburn <drive> "<image>" [/erase]
+        Dim args As String = drive + " """ + isoFile + """"
         If EraseBeforeBurn Then args += " /erase"
         Return RunTool("dvdburn", args)
     End Function
