@@ -121,8 +121,7 @@ Public Class frmMain
             .CheckPathExists = True
             .DefaultExt = ".iso"
             .Filter = "ISO Image files (*.iso)|*.iso|All files (*.*)|*.*"
-            Dim res = .ShowDialog(Me)
-            If res = Windows.Forms.DialogResult.OK Then
+            If .ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
                 ' Setting Text raises TextChanged, which updates the Burn button.
                 txtISOImageFile.Text = .FileName
             End If
@@ -130,7 +129,7 @@ Public Class frmMain
     End Sub
 
     Private Sub WebsiteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WebsiteToolStripMenuItem.Click
-        Dim result = System.Diagnostics.Process.Start("http://www.discburnertools.example")
+        System.Diagnostics.Process.Start("http://www.discburnertools.example")
     End Sub
 
     Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click
