@@ -26,7 +26,6 @@ Public Class frmMain
             ' All is well, show appropriate cursor by setting Effect 
             e.Effect = DragDropEffects.All
         End If
-        Exit Sub
     End Sub
 
     Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -17,8 +17,4 @@ Public Class frmOutput
     Private Sub cmdOK_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdOK.Click
         Me.Close()
     End Sub
-
-    Private Sub frmOutput_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-
-    End Sub
 End Class
