@@ -68,7 +68,7 @@ Public Class frmMain
     Public Sub EnableBurnButton()
         If txtISOImageFile.Text <> "" Then
             If cboBurnAs.SelectedIndex <> -1 Then
-                If Not (cboBurnTo.SelectedIndex = -1) Then
+                If cboBurnTo.SelectedIndex <> -1 Then
                     cmdBurn.Enabled = True
                 End If
             End If

@@ -4,7 +4,7 @@ Public Class frmOutput
     ''' Blocks until the user closes the dialog; output appears after a timestamp line and one blank
     ''' line.
     ''' </summary>
-    Public Sub ShowDialog(ByVal parent As IWin32Window, ByVal output As String)
+    Public Overloads Sub ShowDialog(ByVal parent As IWin32Window, ByVal output As String)
         With txtOutput
             .Text = Now.ToLongDateString + " " + Now.ToLongTimeString + vbCrLf
             .Text += vbCrLf + output
